@@ -167,8 +167,8 @@ Public Class Form1
         'This states that our variable is zero.
         z = 0
 
-        ' Unlike the flight number search, this lists every matching record. Rows are added to
-        ' whatever the list already holds.
+        ' Unlike the flight number search, this lists every matching record, in a cleared list.
+        lstFlights.Items.Clear()
         For y = 0 To gintlastrecord
             If x = gstrDeparture(y).ToString Then
                 'True condition for Search
@@ -215,7 +215,7 @@ Public Class Form1
         'This states that our variable is zero.
         z = 0
 
-
+        lstFlights.Items.Clear()
         For y = 0 To gintlastrecord
             If x = gstrArrival(y).ToString Then
                 'True condition for Search
