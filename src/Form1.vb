@@ -250,4 +250,120 @@ Public Class Form1
         lstFlights.Items.Clear()
         'clears everything out of list box
     End Sub
+
+    Private Sub btnSortFlight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSortFlight.Click
+
+        Dim i As Integer, j As Integer
+
+        If Not (radFlight.Checked Or radDeparture.Checked Or radArrival.Checked) Then
+            lblMessage.Text = "Please choose Flight Number, Departure City or Arrival City to sort by."
+        Else
+            'bubble sort: each pass moves the largest remaining record to the end
+            For i = 0 To gintlastrecord - 1
+                For j = 0 To gintlastrecord - 1 - i
+                    If sortsafter(j, j + 1) Then
+                        swaprecords(j, j + 1)
+                    End If
+                Next
+            Next
+
+            lblMessage.Text = "Flights sorted."
+            displayall()
+        End If
+    End Sub
+
+    Private Function sortsafter(ByVal a As Integer, ByVal b As Integer) As Boolean
+        'True when record a belongs after record b in the order of the checked radio button
+
+        If radFlight.Checked Then
+            Return gintFlightNum(a) > gintFlightNum(b)
+        ElseIf radDeparture.Checked Then
+            Return String.Compare(gstrDeparture(a), gstrDeparture(b)) > 0
+        Else
+            Return String.Compare(gstrArrival(a), gstrArrival(b)) > 0
+        End If
+    End Function
+
+    Private Sub swaprecords(ByVal a As Integer, ByVal b As Integer)
+        'swaps records a and b in all eight arrays, so every record stays whole
+
+        swap(gintFlightNum, a, b)
+        swap(gstrDeparture, a, b)
+        swap(gstrArrival, a, b)
+        swap(gintDepartTime, a, b)
+        swap(gstrDepartAorP, a, b)
+        swap(gintArrivalTime, a, b)
+        swap(gstrArrivalAorP, a, b)
+        swap(gdecFare, a, b)
+    End Sub
+
+    Private Sub swap(Of T)(ByVal items() As T, ByVal a As Integer, ByVal b As Integer)
+
+        Dim temp As T = items(a)
+        items(a) = items(b)
+        items(b) = temp
+    End Sub
+
+    Private Sub btnAddFlight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddFlight.Click
+
+        Dim prompts() As String = {"flight number", "departing city", "arrival city", "departure time", "AM or PM",
+                                   "arrival time", "AM or PM", "fare"}
+        Dim x(7) As String, i As Integer
+        'x holds the eight answers, in the order of the lines of Flights.txt
+
+        If gintlastrecord = UBound(gintFlightNum) Then
+            lblMessage.Text = "The list is full. No flight added."
+        Else
+            For i = 0 To 7
+                x(i) = InputBox("Please enter " & prompts(i), "Add Flight")
+            Next
+
+            'flight number, departure time, arrival time and fare must be numbers
+            If Not (IsNumeric(x(0)) And IsNumeric(x(3)) And IsNumeric(x(5)) And IsNumeric(x(7))) Then
+                lblMessage.Text = "Flight number, times and fare must be numbers. No flight added."
+            Else
+                gintlastrecord = gintlastrecord + 1
+                gintFlightNum(gintlastrecord) = x(0)
+                gstrDeparture(gintlastrecord) = x(1)
+                gstrArrival(gintlastrecord) = x(2)
+                gintDepartTime(gintlastrecord) = x(3)
+                gstrDepartAorP(gintlastrecord) = x(4)
+                gintArrivalTime(gintlastrecord) = x(5)
+                gstrArrivalAorP(gintlastrecord) = x(6)
+                gdecFare(gintlastrecord) = x(7)
+
+                lblMessage.Text = "Flight " & x(0) & " added."
+                displayall()
+            End If
+        End If
+    End Sub
+
+    Private Sub btnDeleteflight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteflight.Click
+
+        Dim z As String, i As Integer, k As Integer
+        'z holds the flight number entered, k the record number of its first match or -1
+
+        z = InputBox("Please enter flight number", , "Input Flight Number")
+        lblMessage.Text = "Deleting flight " & z
+
+        k = -1
+        For i = gintlastrecord To 0 Step -1
+            If z = gintFlightNum(i).ToString Then
+                k = i
+            End If
+        Next
+
+        If k = -1 Then
+            lblMessage.Text = lblMessage.Text & ". Flight number " & z & " not found."
+        Else
+            'moves the record to the end, one place at a time, so the later records move up in order
+            For i = k To gintlastrecord - 1
+                swaprecords(i, i + 1)
+            Next
+            gintlastrecord = gintlastrecord - 1
+
+            lblMessage.Text = lblMessage.Text & ". Flight number " & z & " deleted."
+            displayall()
+        End If
+    End Sub
 End Class
