@@ -25,19 +25,19 @@ Public Class Form1Tests
     ' Clicks a button of the form; each InputBox it opens is answered with the next answer.
     Private Shared Sub Click(form As Form, button As String, ParamArray answers As String())
         Dim pending As New Queue(Of String)(answers)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   For Each dialog As Form In Application.OpenForms
-                                       If dialog IsNot form AndAlso dialog.Visible AndAlso dialog.DialogResult = DialogResult.None Then
-                                           dialog.Controls.OfType(Of TextBox)().Single().Text = pending.Dequeue()
-                                           dialog.AcceptButton.PerformClick()
-                                           Exit For
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
-        CType(form.Controls(button), Button).PerformClick()
-        timer.Dispose()
+        Using timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub()
+                                       For Each dialog As Form In Application.OpenForms
+                                           If dialog IsNot form AndAlso dialog.Visible AndAlso dialog.DialogResult = DialogResult.None Then
+                                               dialog.Controls.OfType(Of TextBox)().Single().Text = pending.Dequeue()
+                                               dialog.AcceptButton.PerformClick()
+                                               Exit For
+                                           End If
+                                       Next
+                                   End Sub
+            timer.Start()
+            CType(form.Controls(button), Button).PerformClick()
+        End Using
         Assert.Empty(pending)
     End Sub
 
@@ -103,6 +103,66 @@ Public Class Form1Tests
             Click(form, "btnClear")
             Assert.Empty(Rows(form))
             Assert.Equal("Displaying all flights.", Message(form))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SortOrdersWholeRecordsByTheCheckedRadioButton()
+        Using form = Open()
+            Click(form, "btnSortFlight")
+            Assert.StartsWith("Please choose", Message(form))
+            Click(form, "btndisplay")
+            Assert.Equal({Flight300, Flight100, Flight20, Flight410}, Rows(form))
+            CType(form.Controls("radFlight"), RadioButton).Checked = True
+            Click(form, "btnSortFlight")
+            Assert.Equal({Flight20, Flight100, Flight300, Flight410}, Rows(form))
+            CType(form.Controls("radArrival"), RadioButton).Checked = True
+            Click(form, "btnSortFlight")
+            Assert.Equal({Flight300, Flight20, Flight100, Flight410}, Rows(form))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AddFlightListsANewFlightAndRejectsAFareThatIsNotANumber()
+        Dim flight500 = "500|Austin|815 AM|Denver|1030 AM|" & 120.5D.ToString("C")
+        Using form = Open()
+            Click(form, "btnAddFlight", "500", "Austin", "Denver", "815", "AM", "1030", "AM", "120.5")
+            Assert.Equal({Flight300, Flight100, Flight20, Flight410, flight500}, Rows(form))
+            Click(form, "Button1", "500")
+            Assert.Equal({flight500}, Rows(form))
+            Click(form, "btnAddFlight", "600", "Austin", "Denver", "815", "AM", "1030", "AM", "free")
+            Assert.Contains("No flight added", Message(form))
+            Click(form, "btndisplay")
+            Assert.Equal(5, Rows(form).Length)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AddFlightAddsNothingWhenTheArraysAreFull()
+        Dim folder = Environment.CurrentDirectory
+        Environment.CurrentDirectory = IO.Directory.CreateDirectory("full").FullName
+        IO.File.WriteAllLines("Flights.txt", Enumerable.Range(1, 51).SelectMany(Function(n) {n.ToString, "Denver", "Boston", "930", "AM", "1145", "AM", "199.99"}))
+        Try
+            Using form = Open()
+                Click(form, "btnAddFlight")
+                Assert.Contains("No flight added", Message(form))
+                Click(form, "btndisplay")
+                Assert.Equal(51, Rows(form).Length)
+            End Using
+        Finally
+            Environment.CurrentDirectory = folder
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DeleteFlightRemovesItKeepingTheOrderOrSaysNotFound()
+        Using form = Open()
+            Click(form, "btnDeleteflight", "100")
+            Assert.Equal({Flight300, Flight20, Flight410}, Rows(form))
+            Click(form, "btnDeleteflight", "999")
+            Assert.Contains("not found", Message(form))
+            Click(form, "btndisplay")
+            Assert.Equal({Flight300, Flight20, Flight410}, Rows(form))
         End Using
     End Sub
 
