@@ -23,7 +23,8 @@ Public Class Form1
         i = 0
         'counter variable
 
-        While (x.Peek <> -1)
+        ' Reading stops at the arrays' bound, so records after the 51st are not loaded.
+        While (x.Peek <> -1 And i <= UBound(gintFlightNum))
             ' Each record is eight lines in this fixed order (number, departure city, arrival
             ' city, departure time, AM/PM, arrival time, AM/PM, fare). Changing the file layout
             ' means changing these reads together.
@@ -40,6 +41,7 @@ Public Class Form1
             i = i + 1
             'increment counter variable
         End While
+        x.Close()
 
         ' An empty file leaves i at 0, so this is -1 and every For loop up to it runs zero times.
         gintlastrecord = i - 1

@@ -56,6 +56,8 @@ Public Class Form1Tests
             Click(form, "btndisplay")
             Assert.Equal({Flight300, Flight100, Flight20, Flight410}, Rows(form))
             Assert.Equal("Displaying all flights.", Message(form))
+            ' Form1_Load has closed Flights.txt, so it can be opened for writing with no sharing.
+            IO.File.Open("Flights.txt", IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Close()
         End Using
     End Sub
 
@@ -141,7 +143,8 @@ Public Class Form1Tests
     Public Sub AddFlightAddsNothingWhenTheArraysAreFull()
         Dim folder = Environment.CurrentDirectory
         Environment.CurrentDirectory = IO.Directory.CreateDirectory("full").FullName
-        IO.File.WriteAllLines("Flights.txt", Enumerable.Range(1, 51).SelectMany(Function(n) {n.ToString, "Denver", "Boston", "930", "AM", "1145", "AM", "199.99"}))
+        ' One record more than the arrays hold: the form loads the first 51.
+        IO.File.WriteAllLines("Flights.txt", Enumerable.Range(1, 52).SelectMany(Function(n) {n.ToString, "Denver", "Boston", "930", "AM", "1145", "AM", "199.99"}))
         Try
             Using form = Open()
                 Click(form, "btnAddFlight")
