@@ -31,7 +31,7 @@ Partial Class Form1
         Me.ColumnHeader5 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader6 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.lblMessage = New System.Windows.Forms.Label()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnSearchFlightNumber = New System.Windows.Forms.Button()
         Me.btnDisplayAllFlightsFrom = New System.Windows.Forms.Button()
         Me.btnSortFlight = New System.Windows.Forms.Button()
         Me.btnAddFlight = New System.Windows.Forms.Button()
@@ -100,14 +100,14 @@ Partial Class Form1
         Me.lblMessage.TabIndex = 3
         Me.lblMessage.Text = "Label1"
         '
-        'Button1
+        'btnSearchFlightNumber
         '
-        Me.Button1.Location = New System.Drawing.Point(12, 100)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(125, 53)
-        Me.Button1.TabIndex = 4
-        Me.Button1.Text = "Search Flight Numbers"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnSearchFlightNumber.Location = New System.Drawing.Point(12, 100)
+        Me.btnSearchFlightNumber.Name = "btnSearchFlightNumber"
+        Me.btnSearchFlightNumber.Size = New System.Drawing.Size(125, 53)
+        Me.btnSearchFlightNumber.TabIndex = 4
+        Me.btnSearchFlightNumber.Text = "Search Flight Numbers"
+        Me.btnSearchFlightNumber.UseVisualStyleBackColor = True
         '
         'btnDisplayAllFlightsFrom
         '
@@ -220,7 +220,7 @@ Partial Class Form1
         Me.Controls.Add(Me.btnAddFlight)
         Me.Controls.Add(Me.btnSortFlight)
         Me.Controls.Add(Me.btnDisplayAllFlightsFrom)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnSearchFlightNumber)
         Me.Controls.Add(Me.lblMessage)
         Me.Controls.Add(Me.lstFlights)
         Me.Controls.Add(Me.btndisplay)
@@ -239,7 +239,7 @@ Partial Class Form1
     Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
     Friend WithEvents lblMessage As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnSearchFlightNumber As System.Windows.Forms.Button
     Friend WithEvents btnDisplayAllFlightsFrom As System.Windows.Forms.Button
     Friend WithEvents btnSortFlight As System.Windows.Forms.Button
     Friend WithEvents btnAddFlight As System.Windows.Forms.Button

@@ -87,7 +87,7 @@ Public Class Form1
     End Sub
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnSearchFlightNumber_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearchFlightNumber.Click
 
         Dim z As String, x As Integer
         'z holds the flight number entered in the input box
@@ -154,7 +154,7 @@ Public Class Form1
         Me.Close()
     End Sub
 
-    Private Sub btnDisplayAllFlights_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDisplayAllFlightsFrom.Click
+    Private Sub btnDisplayAllFlightsFrom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDisplayAllFlightsFrom.Click
 
         Dim x As String, y As Integer, z As Integer, k As Integer
         'x holds the departing city entered, y is the loop counter, z is set to 1 when a match is found
@@ -202,7 +202,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDisplayFlightsTo.Click
+    Private Sub btnDisplayFlightsTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDisplayFlightsTo.Click
 
         Dim x As String, y As Integer, z As Integer, k As Integer
         'x holds the arriving city entered, y is the loop counter, z is set to 1 when a match is found

@@ -64,9 +64,9 @@ Public Class Form1Tests
     <Fact>
     Public Sub SearchFlightNumbersFindsOneFlightOrSaysNotFound()
         Using form = Open()
-            Click(form, "Button1", "20")
+            Click(form, "btnSearchFlightNumber", "20")
             Assert.Equal({Flight20}, Rows(form))
-            Click(form, "Button1", "999")
+            Click(form, "btnSearchFlightNumber", "999")
             Assert.Empty(Rows(form))
             Assert.Contains("not found", Message(form))
         End Using
@@ -130,7 +130,7 @@ Public Class Form1Tests
         Using form = Open()
             Click(form, "btnAddFlight", "500", "Austin", "Denver", "815", "AM", "1030", "AM", "120.5")
             Assert.Equal({Flight300, Flight100, Flight20, Flight410, flight500}, Rows(form))
-            Click(form, "Button1", "500")
+            Click(form, "btnSearchFlightNumber", "500")
             Assert.Equal({flight500}, Rows(form))
             Click(form, "btnAddFlight", "600", "Austin", "Denver", "815", "AM", "1030", "AM", "free")
             Assert.Contains("No flight added", Message(form))
