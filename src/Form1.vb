@@ -181,10 +181,9 @@ Public Class Form1
                 'assigning
                 Dim a As New ListViewItem(gintFlightNum(k).ToString)
                 a.SubItems.Add(gstrDeparture(k).ToString)
-                ' k equals y here, so mixing the two indexes still reads the same record.
-                a.SubItems.Add(gintDepartTime(k) & " " & gstrDepartAorP(y).ToString)
+                a.SubItems.Add(gintDepartTime(k) & " " & gstrDepartAorP(k).ToString)
                 a.SubItems.Add(gstrArrival(k).ToString)
-                a.SubItems.Add(gintArrivalTime(k) & " " & gstrArrivalAorP(y).ToString)
+                a.SubItems.Add(gintArrivalTime(k) & " " & gstrArrivalAorP(k).ToString)
                 a.SubItems.Add(gdecFare(k).ToString("C"))
                 lstFlights.Items.Add(a)
                 z = 1
@@ -228,10 +227,9 @@ Public Class Form1
                 'assigning
                 Dim a As New ListViewItem(gintFlightNum(k).ToString)
                 a.SubItems.Add(gstrDeparture(k).ToString)
-                ' k equals y here, so mixing the two indexes still reads the same record.
-                a.SubItems.Add(gintDepartTime(k) & " " & gstrDepartAorP(y).ToString)
+                a.SubItems.Add(gintDepartTime(k) & " " & gstrDepartAorP(k).ToString)
                 a.SubItems.Add(gstrArrival(k).ToString)
-                a.SubItems.Add(gintArrivalTime(k) & " " & gstrArrivalAorP(y).ToString)
+                a.SubItems.Add(gintArrivalTime(k) & " " & gstrArrivalAorP(k).ToString)
                 a.SubItems.Add(gdecFare(k).ToString("C"))
                 lstFlights.Items.Add(a)
                 z = 1
